@@ -4,22 +4,24 @@ Public Class Form1Tests
     Implements IDisposable
 
     Private ReadOnly vocabsFolder As String = Path.Combine(Application.StartupPath, "vocabs")
+    Private ReadOnly germanFrench As String = Path.Combine(vocabsFolder, "german-french.txt")
+    Private ReadOnly englishItalian As String() = File.ReadAllLines(Path.Combine(vocabsFolder, "english-italian.txt"))
     Private ReadOnly form As Form1
 
     Public Sub New()
-        File.WriteAllLines(Path.Combine(vocabsFolder, "german-french.txt"), {"Hund,chien"})
+        File.WriteAllLines(germanFrench, {"Hund,chien"})
         form = New Form1()
         form.Show()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         form.Close()
-        File.Delete(Path.Combine(vocabsFolder, "german-french.txt"))
+        File.Delete(germanFrench)
     End Sub
 
     ' The other column of the english-italian.txt line whose given column is the word asked.
     Private Function Answer(Optional column As Integer = 1) As String
-        For Each line As String In File.ReadAllLines(Path.Combine(vocabsFolder, "english-italian.txt"))
+        For Each line As String In englishItalian
             Dim parts As String() = line.Split(","c)
             If parts(1 - column) = form.lblPrompt.Text Then Return parts(column)
         Next
@@ -81,7 +83,7 @@ Public Class Form1Tests
         Assert.Equal("", NextWord())
         Assert.Equal(unchecked, form.lblPrompt.Text)
 
-        Dim count As Integer = File.ReadAllLines(Path.Combine(vocabsFolder, "english-italian.txt")).Length
+        Dim count As Integer = englishItalian.Length
         Dim asked As New List(Of String)()
         For i As Integer = 1 To count - 1
             asked.Add(form.lblPrompt.Text)
