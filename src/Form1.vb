@@ -62,14 +62,15 @@ Public Class Form1
     End Sub
 
     Private Sub ShowNextWord()
-        ' Wraps around after the last word: the index resets and the list is reshuffled.
-        If currentWordIndex >= words.Count Then
+        ' Wraps around after the last word: the index resets and the list is reshuffled. An empty
+        ' list has no word to ask, so the prompt is cleared.
+        If words.Count > 0 AndAlso currentWordIndex >= words.Count Then
             MessageBox.Show("You have completed all the words!", "Finished")
             currentWordIndex = 0
             ShuffleWords()
         End If
 
-        Dim currentWord As KeyValuePair(Of String, String) = words(currentWordIndex)
+        Dim currentWord As KeyValuePair(Of String, String) = If(words.Count > 0, words(currentWordIndex), Nothing)
         ' showEnglish True prompts with the first column (Key) and expects the second column
         ' (Value).
         lblPrompt.Text = If(showEnglish, currentWord.Key, currentWord.Value)
@@ -80,7 +81,7 @@ Public Class Form1
     Private Sub btnCheck_Click(sender As Object, e As EventArgs) Handles btnCheck.Click
         Dim userAnswer As String = txtAnswer.Text.Trim().ToLower()
 
-        If userAnswer = "" Then
+        If userAnswer = "" OrElse words.Count = 0 Then
             Exit Sub
         End If
 

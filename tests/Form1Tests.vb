@@ -33,8 +33,8 @@ Public Class Form1Tests
         form.btnCheck.PerformClick()
     End Sub
 
-    ' Clicks Next; returns the caption of the message box that it shows, closed here, or "".
-    Private Function NextWord() As String
+    ' Clicks the button; returns the caption of the message box that it shows, closed here, or "".
+    Private Function Press(button As Button) As String
         Dim caption As String = ""
         Dim closer As New Timer With {.Interval = 100}
         AddHandler closer.Tick, Sub()
@@ -47,7 +47,7 @@ Public Class Form1Tests
                                     Next
                                 End Sub
         closer.Start()
-        form.btnNext.PerformClick()
+        button.PerformClick()
         closer.Dispose()
         Return caption
     End Function
@@ -80,7 +80,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub Next_KeepsAnUncheckedWordAndWrapsRoundAfterTheLast()
         Dim unchecked As String = form.lblPrompt.Text
-        Assert.Equal("", NextWord())
+        Assert.Equal("", Press(form.btnNext))
         Assert.Equal(unchecked, form.lblPrompt.Text)
 
         Dim count As Integer = englishItalian.Length
@@ -88,13 +88,13 @@ Public Class Form1Tests
         For i As Integer = 1 To count - 1
             asked.Add(form.lblPrompt.Text)
             Check(Answer())
-            Assert.Equal("", NextWord())
+            Assert.Equal("", Press(form.btnNext))
             Assert.True(form.btnCheck.Enabled)
         Next
         asked.Add(form.lblPrompt.Text)
         Check(Answer())
 
-        Assert.Equal("Finished", NextWord())
+        Assert.Equal("Finished", Press(form.btnNext))
         Assert.Equal(count, asked.Distinct().Count())
         Assert.NotNull(Answer())
     End Sub
@@ -119,5 +119,11 @@ Public Class Form1Tests
         Assert.Equal("Hund", form.lblPrompt.Text)
         Assert.Equal("German to French", form.rbEnglish.Text)
         Assert.Equal("French to German", form.rbItalian.Text)
+
+        File.WriteAllLines(germanFrench, {"Hund chien"})
+        form.ListBox1.SelectedItem = "german-french.txt"
+        Assert.Equal("", Press(form.btnVocab))
+        Check("Hund")
+        Assert.Equal("", form.lblPrompt.Text & form.lblCorrect.Text)
     End Sub
 End Class
