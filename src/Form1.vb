@@ -76,6 +76,7 @@ Public Class Form1
         lblPrompt.Text = If(showEnglish, currentWord.Key, currentWord.Value)
         lblCorrect.Text = ""
         txtAnswer.Text = ""
+        btnCheck.Enabled = True
     End Sub
 
     Private Sub btnCheck_Click(sender As Object, e As EventArgs) Handles btnCheck.Click
@@ -85,8 +86,8 @@ Public Class Form1
             Exit Sub
         End If
 
-        ' Check stays disabled until Next, so each word is scored once. The index only advances
-        ' here, so pressing Next without checking shows the same word again.
+        ' Check stays disabled until a new word is shown, so each word is scored once. The index
+        ' only advances here, so pressing Next without checking shows the same word again.
         btnCheck.Enabled = False
         Dim currentWord As KeyValuePair(Of String, String) = words(currentWordIndex)
         ' Both sides are lowercased, so case never counts.
