@@ -104,7 +104,6 @@ Public Class Form1
 
     Private Sub btnNext_Click(sender As Object, e As EventArgs) Handles btnNext.Click
         ShowNextWord()
-        btnCheck.Enabled = True
     End Sub
 
     Private Sub rbEnglish_CheckedChanged(sender As Object, e As EventArgs) Handles rbEnglish.CheckedChanged
